@@ -129,19 +129,19 @@ Partial Public Class Form1
         End Try
         Return False
     End Function
-    Private Sub OnInsertPageNumberClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnInsertPageNumberClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClickMenuItem23.Click
         ' The menu command always targets the footer. The header path is reached only through a
         ' direct call with HeaderFooterType.Header.
         AddPageNumberField(HeaderFooterType.Footer)
     End Sub
-    Private Sub OnClearPageNumbersClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnClearPageNumbersClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClickMenuItem25.Click
         ClearPageNumberFields()
     End Sub
-    Private Sub OnSaveQuickClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSaveQuickClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button03.Click
         SaveQuick()
     End Sub
     Private Overloads Sub OnFormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        If AppState.IsModified = True Then
+        If AppState.DocIsModified = True Then
             Dim r As Object = MessageBox.Show("Would you like to save " + AppState.DocName, "Save Document", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Warning)
             If r = DialogResult.Yes Then
                 SaveQuick()
@@ -154,9 +154,9 @@ Partial Public Class Form1
             End If
         End If
         ' Runs on every close attempt, including ones just cancelled above.
-        AppState.MySettings.Save(AppState.MyModule1)
+        My.Settings.Save()
     End Sub
-    Private Sub OnInsertTableClick2(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnInsertTableClick2(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button29.Click
         GetTextControl().Tables.Add()
     End Sub
     Private Sub OnNoOpClick1(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -168,12 +168,12 @@ Partial Public Class Form1
     Private Sub OnNoOpClick3(ByVal sender As Object, ByVal e As System.EventArgs)
 
     End Sub
-    Private Sub OnSectionFormatClick2(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSectionFormatClick2(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button26.Click
         ' The number passed selects the section format dialog's starting page. Each menu entry
         ' below passes a different one.
         GetTextControl().SectionFormatDialog(0)
     End Sub
-    Private Sub OnFindClick2(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnFindClick2(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button41.Click
         GetTextControl().Find()
     End Sub
     Private Sub OnStatisticsClick2(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -183,19 +183,19 @@ Partial Public Class Form1
         s.ShowDialog()
     End Sub
 
-    Private Sub OnToggleControlCharsClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnToggleControlCharsClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button28.Click
         GetTextControl().ControlChars = Not GetTextControl().ControlChars
     End Sub
-    Private Sub OnFontClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnFontClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClickMenuItem33.Click
         GetTextControl().FontDialog()
     End Sub
-    Private Sub OnParagraphFormatClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnParagraphFormatClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClickMenuItem34.Click
         GetTextControl().ParagraphFormatDialog()
     End Sub
-    Private Sub OnTabsClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnTabsClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClickMenuItem36.Click
         GetTextControl().TabDialog()
     End Sub
-    Private Sub OnImageAttributesClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnImageAttributesClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClickMenuItem37.Click
         ' Any failure of the dialog is reported as the cursor not being in an image, whatever its
         ' real cause.
         Try
@@ -204,7 +204,7 @@ Partial Public Class Form1
             MessageBox.Show("Must put cursor inside image", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
     End Sub
-    Private Sub OnTextFrameAttributesClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnTextFrameAttributesClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClickMenuItem38.Click
         Try
             ' Any failure of the dialog is reported as the cursor not being in a text frame.
             GetTextControl().TextFrameAttributesDialog()
@@ -212,25 +212,25 @@ Partial Public Class Form1
             MessageBox.Show("Must put in Text Frame", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
     End Sub
-    Private Sub OnSectionFormatSecondClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSectionFormatSecondClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClickMenuItem40.Click
         GetTextControl().SectionFormatDialog(2)
     End Sub
-    Private Sub OnSectionFormatThirdClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSectionFormatThirdClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClickMenuItem43.Click
         GetTextControl().SectionFormatDialog(3)
     End Sub
-    Private Sub OnFormattingStylesClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnFormattingStylesClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClickMenuItem39.Click
         GetTextControl().FormattingStylesDialog()
     End Sub
     Private Sub OnFontDialogClick(ByVal sender As Object, ByVal e As System.EventArgs)
         GetTextControl().FontDialog()
     End Sub
-    Private Sub OnSectionFormatFirstClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSectionFormatFirstClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClickMenuItem22.Click
         GetTextControl().SectionFormatDialog(1)
     End Sub
-    Private Sub OnListFormatClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnListFormatClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClickMenuItem35.Click
         GetTextControl().ListFormatDialog()
     End Sub
-    Private Sub OnTableFormatClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnTableFormatClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClickMenuItem44.Click
         ' Any failure of the dialog is reported as the cursor not being outside a table.
         Try
             GetTextControl().TableFormatDialog()
@@ -238,11 +238,11 @@ Partial Public Class Form1
             MessageBox.Show("Cursor must be in table", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
     End Sub
-    Private Sub OnAddTableClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnAddTableClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClickMenuItem46.Click
         GetTextControl().Tables.Add()
     End Sub
 
-    Private Sub OnAddColumnBeforeClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnAddColumnBeforeClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClickMenuItem47.Click
 
         ' Table edits from here on swallow every exception, so a click where the operation cannot
         ' apply does nothing and shows no message.
@@ -256,7 +256,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub OnAddColumnAfterClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnAddColumnAfterClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClickMenuItem48.Click
         Try
             ' add empty column after the current one
             GetTextControl().Tables.GetItem.Columns.Add(TableAddPosition.After)
@@ -267,7 +267,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub OnAddRowBeforeClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnAddRowBeforeClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem49.Click
         Try
             ' add new row (above the selected cell)
             GetTextControl().Tables.GetItem.Rows.Add(TableAddPosition.Before, 1)
@@ -277,7 +277,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub OnAddRowAfterClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnAddRowAfterClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClickMenuItem50.Click
         Try
 
             ' add new row (below the selected cell)
@@ -288,7 +288,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub OnDeleteTableClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnDeleteTableClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClickMenuItem52.Click
         Try
             ' delete current table
 
@@ -300,7 +300,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub OnDeleteColumnClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnDeleteColumnClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClickMenuItem53.Click
         Try
             ' remove selected column
             GetTextControl().Tables.GetItem.Columns.Remove()
@@ -311,7 +311,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub OnDeleteRowClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnDeleteRowClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClickMenuItem54.Click
         Try
 
             ' remove selected row
@@ -327,7 +327,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub OnDeleteCellsClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnDeleteCellsClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClickMenuItem56.Click
         Try
             ' remove selected cells
             GetTextControl().Tables.GetItem.Cells.Remove()
@@ -338,7 +338,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub OnDeleteRowsClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnDeleteRowsClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClickMenuItem57.Click
         Try
 
             ' remove selected row
@@ -350,7 +350,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub OnDeleteColumnsClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnDeleteColumnsClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClickMenuItem58.Click
         Try
             ' remove selected column
             GetTextControl().Tables.GetItem.Columns.Remove()
@@ -361,7 +361,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub OnSelectTableClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSelectTableClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem60.Click
         Try
             ' select table
             GetTextControl().Tables.GetItem.Select()
@@ -372,7 +372,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub OnSelectColumnClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSelectColumnClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemTwo.Click
         Try
             ' select selected column
             GetTextControl().Tables.GetItem.Columns.GetItem.Select()
@@ -383,7 +383,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub OnSelectRowClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSelectRowClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemThree.Click
         Try
             ' select selected row
             GetTextControl().Tables.GetItem.Rows.GetItem.Select()
@@ -394,7 +394,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub OnSelectCellClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSelectCellClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemFour.Click
         Try
             ' select active cell
             GetTextControl().Tables.GetItem.Cells.GetItem.Select()
@@ -405,7 +405,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub OnMergeCellsClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnMergeCellsClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemFive.Click
         Try
 
             ' merge selected cells
@@ -417,7 +417,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub OnSplitCellsClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSplitCellsClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemSix.Click
         Try
             ' split merged cells
             GetTextControl().Tables.GetItem.SplitCells()
@@ -433,7 +433,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub OnSplitTableAboveClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSplitTableAboveClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemEight.Click
         Try
 
             ' split table above selected row
@@ -445,7 +445,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub OnSplitTableBelowClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSplitTableBelowClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemNine.Click
         Try
 
             ' split table below selected row
@@ -457,7 +457,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub OnToggleGridLinesClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnToggleGridLinesClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemTen.Click
         Try
 
             ' Toggles grid-line display for all tables in the control, not just the current one.
@@ -468,7 +468,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub OnTableFormatDialogClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnTableFormatDialogClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItemEleven.Click
         ' Unlike OnTableFormatClick, this variant shows no message when the dialog fails.
         Try
 
@@ -480,7 +480,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub OnInsertTextFrameClick2(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnInsertTextFrameClick2(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button10.Click
         Try
 
             ' add new textframe
@@ -496,15 +496,15 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub OnAboutClick2(ByVal sender As Object, ByVal e As System.EventArgs)
-        MyAboutBox.Show()
+    Private Sub OnAboutClick2(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button07.Click
+        FormAbout.Show()
     End Sub
 
 
-    Private Sub OnOptionsClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnOptionsClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClickMenuItem08.Click
         SpellChecker().OptionsDialog()
     End Sub
-    Private Sub OnCheckUpdatesClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnCheckUpdatesClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem17.Click, Button09.Click, TimerOne.Tick
         ' The timer is stopped before starting the check so it does not fire while the worker
         ' runs.
         TimerOne().Enabled = False
@@ -515,7 +515,7 @@ Partial Public Class Form1
     ''' Runs on a worker thread from DoWorkEventArgs. It only raises the UpdateAvailable flag and
     ''' never clears it, so once set, later runs leave at once until something else resets it.
     ''' </summary>
-    Private Sub CheckForUpdate(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs)
+    Private Sub CheckForUpdate(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles DocumentWorker.DoWork
         If My.Settings.UpdateAvailable Then
             Exit Sub
         End If
@@ -545,18 +545,18 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub OnUpdateCheckCompleted(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnUpdateCheckCompleted(ByVal sender As Object, ByVal e As System.EventArgs) Handles DocumentWorker.RunWorkerCompleted, TimerTwo.Tick
         ' Notice controls are only ever shown here. When the flag is false they keep whatever
         ' visibility they already had.
         TimerTwo().Enabled = False
         If My.Settings.UpdateAvailable Then
 
             GetButton11().Visible = True
-            UpdateInfoBox.UpdateHyperlinkAvailable.Visible = True
+            FormAbout.ulabel.Visible = True
         End If
     End Sub
 
-    Private Sub OnWebsiteClick2(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnWebsiteClick2(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button11.Click
         Process.Start("http://www.app-updates.example/downloaduser.php?id=YOUR_DOWNLOAD_ID")
     End Sub
     Private Sub OnNoOpClick6(ByVal sender As Object, ByVal e As System.EventArgs)

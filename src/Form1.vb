@@ -12,8 +12,6 @@ Partial Public Class Form1
     ''' field to Nothing detaches them. These declarations are kept by the Windows Forms designer,
     ''' so hand edits here may be overwritten when the form is changed in the designer.
     ''' </summary>
-    Friend WithEvents _statusStrip As System.Windows.Forms.StatusStrip
-    Friend WithEvents _menuStrip As System.Windows.Forms.MenuStrip
     Friend WithEvents _fileMenu As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _newFileMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _openFileMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -40,8 +38,6 @@ Partial Public Class Form1
     Friend WithEvents _contentsMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _helpMenuSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents _aboutMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _toolStripContainer As System.Windows.Forms.ToolStripContainer
-    Friend WithEvents _toolStrip As System.Windows.Forms.ToolStrip
     Friend WithEvents _newToolStripButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents _openToolStripButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents _saveToolStripButton As System.Windows.Forms.ToolStripButton
@@ -50,12 +46,8 @@ Partial Public Class Form1
     Friend WithEvents _copyToolStripButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents _pasteToolStripButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents _helpToolStripButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents _kryptonManager As ComponentFactory.Krypton.Toolkit.KryptonManager
-    Friend WithEvents _textControl As TXTextControl.TextControl
     Friend WithEvents _topRulerBar As TXTextControl.RulerBar
-    Friend WithEvents _statusBar As TXTextControl.StatusBar
     Friend WithEvents _sideRulerBar As TXTextControl.RulerBar
-    Friend WithEvents _buttonBar As TXTextControl.ButtonBar
     Friend WithEvents _toolBarSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents _toolStripButton1 As System.Windows.Forms.ToolStripButton
     Friend WithEvents _toolStripButton2 As System.Windows.Forms.ToolStripButton
@@ -74,94 +66,16 @@ Partial Public Class Form1
     Friend WithEvents _normalViewMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _printLayoutMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents _headersAndFootersMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _insertMenu As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _pageBreakMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _dateMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _pictureMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _textBoxMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _tableMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _spellCheckMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _documentStatisticsMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _insertMenuSeparator1 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _insertMenuSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _insertMenuSeparator3 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _pageSetupMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _pageSetupSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _pageNumbersMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _formatMenu As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _tablesMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _clearMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _spellChecker As TXTextControl.Proofing.TXSpellChecker
-    Friend WithEvents _openFileDialog As System.Windows.Forms.OpenFileDialog
-    Friend WithEvents _saveFileDialog As System.Windows.Forms.SaveFileDialog
     ''' <summary>
     ''' A Windows Forms timer raises Tick on the UI thread through the message loop. Its handlers
     ''' can touch controls, but a long handler blocks the window, and ticks do not arrive while the
     ''' UI thread is busy.
     ''' </summary>
-    Friend WithEvents _timer1 As System.Windows.Forms.Timer
-    Friend WithEvents _headerAndFooterMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _bottomOfPageMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _topOfPageMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _removeMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _toolStripButton5 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents _toolStripButton11 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents _toolStripButton12 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents _toolStripButton13 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents _toolStripButton14 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents _toolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _fontMenuSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _fontMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _paragraphMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _tabsMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _stylesMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _imageMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _textFrameMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _columnsMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _bordersMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _toolStripButton15 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents _toolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _bulletsAndNumberingMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _tableMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _insertMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _tableMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _columnToLeftMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _columnToRightMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _rowAboveMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _rowBelowMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _deleteMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _tableMenuItem3 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _columnMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _rowsMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _cellsMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _shiftCellsLeftMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _deleteRowMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _deleteColumnMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _selectMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _tableMenuItem4 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _columnMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _rowMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _cellMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _tableSeparator1 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _mergeCellsMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _splitCellsMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _splitTableMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _aboveMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _belowMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _tableSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _gridLinesMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _tableSeparator3 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents _propertiesMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _spellCheckOptionsMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _timer2 As System.Windows.Forms.Timer
     ''' <summary>
     ''' DoWork runs on a thread-pool thread, so it must not read or change any control on this form
     ''' directly. ProgressChanged and RunWorkerCompleted are raised back on the thread that started
     ''' the worker when that thread is the UI thread, so results belong there.
     ''' </summary>
-    Friend WithEvents _backgroundWorker As System.ComponentModel.BackgroundWorker
-    Friend WithEvents _timer3 As System.Windows.Forms.Timer
-    Friend WithEvents _downloadDictionariesMenuItem As System.Windows.Forms.ToolStripMenuItem
 
     ''' <summary>
     ''' All the fields above stay Nothing until InitializeComponent has run. Code that reads or
@@ -170,6 +84,14 @@ Partial Public Class Form1
     Public Sub New()
         InitializeComponent()
     End Sub
+
+    Friend Function GetTextControl() As TXTextControl.TextControl
+        Return TextControl
+    End Function
+
+    Friend Function GetButton11() As ToolStripButton
+        Return Button11
+    End Function
 
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _

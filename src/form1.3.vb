@@ -109,7 +109,7 @@ Partial Public Class Form1
 
         End If
     End Sub
-    Private Sub OnNewDocumentClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnNewDocumentClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem02.Click
         ResetDocument()
     End Sub
 
@@ -164,7 +164,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub OnExitClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnExitClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem08.Click
         Application.Exit()
     End Sub
     Private Sub OnBlankMenuClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -172,87 +172,87 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub OnHelpWebsiteClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnHelpWebsiteClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem19.Click
         System.Diagnostics.Process.Start(ResourceStrings.GetString(111249496))
 
     End Sub
 
-    Private Sub OnPrintClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnPrintClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem06.Click
         ' Print and quick print do the same thing, and both pass DocName as the document name.
         GetTextControl.Print(DocName)
     End Sub
-    Private Sub OnQuickPrintClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnQuickPrintClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         GetTextControl.Print(DocName)
     End Sub
 
 
-    Private Sub OnInsertImageClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnInsertImageClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClickMenuItem04.Click
         Dim newImage As New TXTextControl.Image
         GetTextControl.Images.Add()
 
     End Sub
 
-    Private Sub OnWebsiteClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnWebsiteClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemThirteen.Click
         System.Diagnostics.Process.Start(ResourceStrings.GetString(111249522))
 
     End Sub
 
 
-    Private Sub OnSettingsClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnSettingsClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItemTwelve.Click
         frmSettings.Show()
     End Sub
 
-    Private Sub OnCutClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnCutClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button04.Click
         GetTextControl.Cut()
     End Sub
 
-    Private Sub OnCopyClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnCopyClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button05.Click
         GetTextControl.Copy()
     End Sub
 
-    Private Sub OnPasteClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnPasteClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button06.Click
         GetTextControl.Paste()
     End Sub
-    Private Sub OnUndoClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnUndoClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
         GetTextControl.Undo()
     End Sub
 
-    Private Sub OnRedoClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnRedoClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
         GetTextControl.Redo()
     End Sub
-    Private Sub OnPrintPreviewClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnPrintPreviewClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem07.Click
         GetTextControl.PrintPreview(DocName)
 
     End Sub
-    Private Sub OnFindClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnFindClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem21.Click
         GetTextControl.Find()
     End Sub
 
-    Private Sub OnReplaceClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnReplaceClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem23.Click
         GetTextControl.Replace()
     End Sub
-    Private Sub OnUndoMenuClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnUndoMenuClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem10.Click
         GetTextControl.Undo()
     End Sub
 
-    Private Sub OnRedoMenuClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnRedoMenuClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem11.Click
         GetTextControl.Redo()
     End Sub
 
 
-    Private Sub OnCutMenuClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnCutMenuClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CutToolStripMenuItem.Click
         GetTextControl.Cut()
     End Sub
 
-    Private Sub OnPasteMenuClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnPasteMenuClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem14.Click
         GetTextControl.Paste()
     End Sub
 
-    Private Sub OnCopyMenuClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnCopyMenuClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem13.Click
         GetTextControl.Copy()
     End Sub
 
-    Private Sub OnSelectAllClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnSelectAllClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClickMenuItem17.Click
         GetTextControl.SelectAll()
     End Sub
 
@@ -260,23 +260,23 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub OnClearClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnClearClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteToolStripMenuItem.Click
         GetTextControl.Clear()
     End Sub
 
-    Private Sub OnAboutClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        frmOptions.ShowDialog()
+    Private Sub OnAboutClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem20.Click
+        FormAbout.ShowDialog()
     End Sub
 
-    Private Sub OnSupportClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnSupportClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
         System.Diagnostics.Process.Start(ResourceStrings.GetString(111249522))
     End Sub
 
-    Private Sub OnSaveAsClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnSaveAsClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem05.Click
         SaveAs()
     End Sub
 
-    Private Sub OnSaveClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnSaveClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem04.Click
         SaveQuick()
     End Sub
 
@@ -284,20 +284,20 @@ Partial Public Class Form1
     ''' Spell checking is on only while the dialog call runs. The document is marked modified
     ''' whether or not any correction was made.
     ''' </summary>
-    Private Sub OnSpellCheckClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnSpellCheckClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button30.Click
         GetTextControl.IsSpellCheckingEnabled = True
         SpellChecker.SpellCheckDialog.Show(GetTextControl)
         GetTextControl.IsSpellCheckingEnabled = False
         DocIsModified = True
     End Sub
-    Private Sub OnSpellCheckMenuClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnSpellCheckMenuClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClickMenuItem07.Click
         GetTextControl.IsSpellCheckingEnabled = True
         SpellChecker.SpellCheckDialog.Show(GetTextControl)
         GetTextControl.IsSpellCheckingEnabled = False
         DocIsModified = True
     End Sub
 
-    Private Sub OnOpenClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnOpenClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem03.Click
         OpenDoc()
     End Sub
 
@@ -514,7 +514,7 @@ Partial Public Class Form1
         End If
 
     End Sub
-    Private Sub OnStatisticsClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnStatisticsClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
         Dim stats As New frmStatistics()
         stats.Init(GetTextControl)
         stats.ShowDialog()
@@ -523,11 +523,11 @@ Partial Public Class Form1
     ''' <summary>
     ''' Only sets the flag. Saving, opening and resetting are what clear it.
     ''' </summary>
-    Private Sub OnDocumentModified(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnDocumentModified(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextControl.Changed
         DocIsModified = True
     End Sub
 
-    Private Sub OnInsertTableClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnInsertTableClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem30.Click
         GetTextControl.Tables.Add()
     End Sub
 
@@ -536,35 +536,35 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub OnFocusEditorClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnFocusEditorClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TickTimer.Tick
 
         GetTextControl.Focus()
         ' After this handler runs, TickTimer stays off until something else enables it.
         TickTimer.Enabled = False
     End Sub
 
-    Private Sub OnPrintPreviewToolClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnPrintPreviewToolClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button08.Click
         GetTextControl.PrintPreview(DocName)
     End Sub
 
-    Private Sub OnSectionFormatClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnSectionFormatClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClickMenuItem12.Click
         GetTextControl.SectionFormatDialog(0)
     End Sub
 
-    Private Sub OnCloseClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnCloseClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button01.Click
         ResetDocument()
     End Sub
 
-	Private Sub OnOpenToolClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub OnOpenToolClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button02.Click
 		OpenDoc()
 	End Sub
 
-	Private Sub OnNormalViewClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub OnNormalViewClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem26.Click
 		GetTextControl.ViewMode = ViewMode.Normal
 
 	End Sub
 
-	Private Sub OnPageViewClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub OnPageViewClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem25.Click
 		GetTextControl.ViewMode = ViewMode.PageView
 
 	End Sub
@@ -574,7 +574,7 @@ Partial Public Class Form1
     ''' Edits an existing footer first, then an existing header. Only when the section has neither
     ''' is a header added.
     ''' </summary>
-    Private Sub OnHeaderFooterClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnHeaderFooterClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem27.Click
 
         Try
             Dim sect As TXTextControl.Section = GetTextControl.Sections.GetItem
@@ -609,7 +609,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub OnInsertImageToolClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnInsertImageToolClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button27.Click
         Dim newImage As New TXTextControl.Image
         GetTextControl.Images.Add(newImage, _
              TXTextControl.HorizontalAlignment.Left, _
@@ -621,7 +621,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub OnInsertTextFrameClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnInsertTextFrameClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClickMenuItem05.Click
         Try
             Dim f As TextFrame = GetTextControl.TextFrames.GetItem()
             Dim s As Size = New Size(2268, 2268)
@@ -633,19 +633,19 @@ Partial Public Class Form1
             MessageBox.Show(ex.Message, ProductName)
         End Try
     End Sub
-    Private Sub OnInsertTextClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnInsertTextClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem29.Click
         GetTextControl.Selection.Text = ResourceStrings.GetString(111249548)
 
     End Sub
 
-    Private Sub OnInsertDateClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnInsertDateClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClickMenuItem03.Click
 
         ' The long date follows the current culture's format.
         GetTextControl.Selection.Text = DateTime.Now.ToLongDateString()
 
     End Sub
 
-    Private Sub OnInsertHeaderClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnInsertHeaderClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClickMenuItem24.Click
         AddPageNumberField(HeaderFooterType.Header)
     End Sub
 
