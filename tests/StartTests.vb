@@ -9,7 +9,6 @@ Public Class StartTests
                    Assert.Equal(210.0F, main.TextControl.PageSize.Width)
                    Assert.Equal(297.0F, main.TextControl.PageSize.Height)
                    Assert.Equal(before + 1, Global.AbleWordApp.My.Settings.RunCnt)
-                   Ui.CloseForm1(main)
                End Sub)
     End Sub
 

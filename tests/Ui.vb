@@ -10,39 +10,68 @@ Imports System.Threading
 Module Ui
     Public Const ProxyPort As Integer = 18914
     Private _invoker As Control
+    Private _thread As Threading.Thread
     Private ReadOnly _pending As New List(Of System.Windows.Forms.Timer)
+    ''' <summary>A fresh folder for the files a test writes.</summary>
+    Public ReadOnly Folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "ablewordtests-" & Guid.NewGuid().ToString("N"))).FullName
 
     Private Sub Start()
-        If _invoker IsNot Nothing Then Return
+        ' File > Exit ends the window thread's loop; the next test starts another.
+        If _thread IsNot Nothing AndAlso Not _thread.Join(200) Then Return
         ' The update check reaches only the stand-in server on this machine.
         WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & ProxyPort)
+        Environment.CurrentDirectory = Folder
         Dim ready As New ManualResetEvent(False)
-        Dim thread As New Thread(Sub()
-                                     _invoker = New Control()
-                                     _invoker.CreateControl()
-                                     ready.Set()
-                                     Application.Run()
-                                 End Sub)
-        thread.SetApartmentState(ApartmentState.STA)
-        thread.IsBackground = True
-        thread.Start()
+        _thread = New Thread(Sub()
+                                 _invoker = New Control()
+                                 _invoker.CreateControl()
+                                 ready.Set()
+                                 Application.Run()
+                             End Sub)
+        _thread.SetApartmentState(ApartmentState.STA)
+        _thread.IsBackground = True
+        _thread.Start()
         ready.WaitOne()
     End Sub
 
-    ''' <summary>Runs work on the window thread; fails where a window it waited for never came.</summary>
+    ''' <summary>
+    ''' Runs work on the window thread, then closes every window. Fails where a window it waited for
+    ''' never came, or where a window nobody answered held it for a minute (that window is closed).
+    ''' </summary>
     Public Sub Run(ByVal work As Action)
         Start()
         Dim failure As Exception = Nothing
-        _invoker.Invoke(Sub()
-                            Try
-                                work()
-                                If _pending.Count > 0 Then failure = New Exception(_pending.Count & " expected window(s) never opened")
-                            Catch ex As Exception
-                                failure = ex
-                            End Try
-                            _pending.ForEach(Sub(t) t.Dispose())
-                            _pending.Clear()
-                        End Sub)
+        Dim stuck As String = Nothing
+        Dim done As IAsyncResult = _invoker.BeginInvoke(
+            Sub()
+                Try
+                    work()
+                    If _pending.Count > 0 Then failure = New Exception(_pending.Count & " expected window(s) never opened")
+                Catch ex As Exception
+                    failure = ex
+                End Try
+                _pending.ForEach(Sub(t) t.Dispose())
+                _pending.Clear()
+                AppState.DocIsModified = False
+                For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                    open.Dispose()
+                Next
+                With Global.AbleWordApp.My.MyProject.Forms
+                    .Form1 = Nothing
+                    .FormAbout = Nothing
+                    .frmSettings = Nothing
+                    .formControl = Nothing
+                End With
+            End Sub)
+        Do Until done.AsyncWaitHandle.WaitOne(60000)
+            _invoker.Invoke(Sub()
+                                Dim modal As List(Of Form) = Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                                stuck &= String.Join(", ", modal.Select(Function(f) f.GetType().Name & " '" & f.Text & "'")) & "; "
+                                modal.ForEach(Sub(f) f.Close())
+                            End Sub)
+        Loop
+        _invoker.EndInvoke(done)
+        If stuck IsNot Nothing Then Throw New Exception("Left waiting: " & stuck & failure?.ToString())
         If failure IsNot Nothing Then Throw New Exception(failure.ToString())
     End Sub
 
@@ -65,16 +94,45 @@ Module Ui
         WhenShown(title, Sub(f) Find(Of Button)(f, Function(b) b.Text.Replace("&", "") = button).PerformClick())
     End Sub
 
+    ''' <summary>Every control inside parent, depth first.</summary>
+    Public Iterator Function Descendants(ByVal parent As Control) As IEnumerable(Of Control)
+        For Each child As Control In parent.Controls
+            Yield child
+            For Each inner As Control In Descendants(child)
+                Yield inner
+            Next
+        Next
+    End Function
+
     ''' <summary>The first control of type T inside parent that pick accepts.</summary>
     Public Function Find(Of T As Control)(ByVal parent As Control, ByVal pick As Func(Of T, Boolean)) As T
-        For Each child As Control In parent.Controls
-            Dim hit As T = TryCast(child, T)
-            If hit IsNot Nothing AndAlso pick(hit) Then Return hit
-            hit = Find(child, pick)
-            If hit IsNot Nothing Then Return hit
-        Next
-        Return Nothing
+        Return Descendants(parent).OfType(Of T)().FirstOrDefault(pick)
     End Function
+
+    ''' <summary>When the dialog titled title opens, fills its fields in order and presses OK.</summary>
+    Public Sub Answer(ByVal title As String, ByVal ParamArray values() As String)
+        WhenShown(title, Sub(f)
+                             Dim fields As List(Of Control) = Descendants(f).Where(Function(c) TypeOf c Is TextBox OrElse TypeOf c Is ComboBox).ToList()
+                             For i As Integer = 0 To values.Length - 1
+                                 If TypeOf fields(i) Is ComboBox Then
+                                     CType(fields(i), ComboBox).SelectedItem = values(i)
+                                 Else
+                                     fields(i).Text = values(i)
+                                 End If
+                             Next
+                             Find(Of Button)(f, Function(b) b.Text = "OK").PerformClick()
+                         End Sub)
+    End Sub
+
+    ''' <summary>When the file dialog titled title opens, types path, picks the filter (1-based; 0 keeps it) and confirms.</summary>
+    Public Sub ChooseFile(ByVal title As String, ByVal path As String, Optional ByVal filterIndex As Integer = 0)
+        WhenShown(title, Sub(f)
+                             Dim boxes As List(Of ComboBox) = f.Controls.OfType(Of ComboBox)().Where(Function(c) c.GetType() Is GetType(ComboBox)).ToList()
+                             If filterIndex > 0 Then boxes(0).SelectedIndex = filterIndex - 1
+                             boxes(1).Text = path
+                             Find(Of Button)(f, Function(b) b.Visible AndAlso b.Text <> "Cancel").PerformClick()
+                         End Sub)
+    End Sub
 
     ''' <summary>Lets the message loop run for the given time.</summary>
     Public Sub Pump(ByVal milliseconds As Integer)
@@ -87,20 +145,15 @@ Module Ui
 
     ''' <summary>
     ''' Opens the main window as the program does. Its Load opens the first command-line argument
-    ''' as a document: under the test host that is no document, so its message is answered first.
+    ''' as a document: under the test host that is no document, so its message is answered, and
+    ''' File > New then leaves that name for an untitled document.
     ''' </summary>
     Public Function OpenForm1() As Form1
         Press("", "OK")
         Dim main As Form1 = Global.AbleWordApp.My.MyProject.Forms.Form1
         main.Show()
         Pump(200)
+        main.MenuItem02.PerformClick()
         Return main
     End Function
-
-    ''' <summary>Closes the main window without asking to save.</summary>
-    Public Sub CloseForm1(ByVal main As Form1)
-        AppState.DocIsModified = False
-        main.Close()
-        Global.AbleWordApp.My.MyProject.Forms.Form1 = Nothing
-    End Sub
 End Module

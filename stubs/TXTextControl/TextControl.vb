@@ -100,7 +100,15 @@ Namespace TXTextControl
                     Throw New NotSupportedException(type.ToString() & " files are not supported.")
             End Select
             If type = StreamType.RichTextFormat OrElse type = StreamType.InternalUnicodeFormat Then
-                Quietly(Sub() Rtf = content)
+                Quietly(Sub()
+                            Rtf = content
+                            ' Mono's box reads the closing paragraph mark as one more line break.
+                            If Text.EndsWith(vbLf) Then
+                                [Select](TextLength - 1, 1)
+                                SelectedText = ""
+                                [Select](0, 0)
+                            End If
+                        End Sub)
             Else
                 Quietly(Sub() Text = content)
             End If
