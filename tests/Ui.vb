@@ -75,11 +75,12 @@ Module Ui
         If failure IsNot Nothing Then Throw New Exception(failure.ToString())
     End Sub
 
-    ''' <summary>When a window whose caption is title opens, hands it to answer.</summary>
-    Public Sub WhenShown(ByVal title As String, ByVal answer As Action(Of Form))
+    ''' <summary>When a window whose caption is title opens (and, given, has fits it), hands it to answer.</summary>
+    Public Sub WhenShown(ByVal title As String, ByVal answer As Action(Of Form), Optional ByVal has As Func(Of Form, Boolean) = Nothing)
         Dim timer As New System.Windows.Forms.Timer() With {.Interval = 50}
         AddHandler timer.Tick, Sub()
-                                   Dim shown As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Visible AndAlso f.Modal AndAlso f.Text = title)
+                                   Dim shown As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(
+                                       Function(f) f.Visible AndAlso f.Modal AndAlso f.Text = title AndAlso (has Is Nothing OrElse has(f)))
                                    If shown Is Nothing Then Return
                                    timer.Stop()
                                    _pending.Remove(timer)
@@ -89,9 +90,10 @@ Module Ui
         timer.Start()
     End Sub
 
-    ''' <summary>When a window whose caption is title opens, clicks its button with that text.</summary>
+    ''' <summary>When a window whose caption is title opens with a button of that text, clicks it.</summary>
     Public Sub Press(ByVal title As String, ByVal button As String)
-        WhenShown(title, Sub(f) Find(Of Button)(f, Function(b) b.Text.Replace("&", "") = button).PerformClick())
+        Dim named As Func(Of Form, Button) = Function(f) Find(Of Button)(f, Function(b) b.Text.Replace("&", "") = button)
+        WhenShown(title, Sub(f) named(f).PerformClick(), Function(f) named(f) IsNot Nothing)
     End Sub
 
     ''' <summary>Every control inside parent, depth first.</summary>

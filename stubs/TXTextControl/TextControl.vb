@@ -16,6 +16,9 @@ Namespace TXTextControl
         ''' <summary>Raised by edits, not by Load or ResetContents.</summary>
         Public Event Changed As EventHandler
         Private _quiet As Boolean
+        Private ReadOnly _undo As New Stack(Of String)
+        Private ReadOnly _redo As New Stack(Of String)
+        Private _state As String = ""
 
         Public Sub New()
             Selection = New Selection(Me)
@@ -56,14 +59,55 @@ Namespace TXTextControl
             Return If(PageUnit = MeasuringUnit.Millimeter, value * 56.6929F, value)
         End Function
 
+        ''' <summary>Each edit records the document as it was, for Undo; Mono's own undo garbles text.</summary>
         Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
             MyBase.OnTextChanged(e)
-            If Not _quiet Then RaiseEvent Changed(Me, e)
+            If _quiet Then Return
+            _undo.Push(_state)
+            _redo.Clear()
+            _state = Rtf
+            RaiseEvent Changed(Me, e)
+        End Sub
+
+        Public Shadows Sub Undo()
+            If _undo.Count > 0 Then Restore(_undo, _redo)
+        End Sub
+
+        Public Shadows Sub Redo()
+            If _redo.Count > 0 Then Restore(_redo, _undo)
+        End Sub
+
+        Private Sub Restore(ByVal source As Stack(Of String), ByVal target As Stack(Of String))
+            target.Push(_state)
+            _state = source.Pop()
+            _quiet = True
+            SetRtf(_state)
+            _quiet = False
+            RaiseEvent Changed(Me, EventArgs.Empty)
+        End Sub
+
+        Private Sub SetRtf(ByVal content As String)
+            If content = "" Then
+                Text = ""
+                Return
+            End If
+            Rtf = content
+            ' Mono's box reads the closing paragraph mark as one more line break.
+            If Text.EndsWith(vbLf) Then
+                [Select](TextLength - 1, 1)
+                SelectedText = ""
+            End If
+            [Select](TextLength, 0)
         End Sub
 
         ''' <summary>Deletes the selection.</summary>
         Public Shadows Sub Clear()
             SelectedText = ""
+        End Sub
+
+        ''' <summary>Pastes the clipboard's text; Mono's box would add a line break after pasted RTF.</summary>
+        Public Shadows Sub Paste()
+            SelectedText = Clipboard.GetText()
         End Sub
 
         ''' <summary>Empties the document with its tables, frames, images and headers/footers.</summary>
@@ -79,7 +123,9 @@ Namespace TXTextControl
                 TextFrames.Clear()
                 Images.Clear()
                 change()
-                ClearUndo()
+                _undo.Clear()
+                _redo.Clear()
+                _state = Rtf
             Finally
                 _quiet = False
             End Try
@@ -100,15 +146,7 @@ Namespace TXTextControl
                     Throw New NotSupportedException(type.ToString() & " files are not supported.")
             End Select
             If type = StreamType.RichTextFormat OrElse type = StreamType.InternalUnicodeFormat Then
-                Quietly(Sub()
-                            Rtf = content
-                            ' Mono's box reads the closing paragraph mark as one more line break.
-                            If Text.EndsWith(vbLf) Then
-                                [Select](TextLength - 1, 1)
-                                SelectedText = ""
-                                [Select](0, 0)
-                            End If
-                        End Sub)
+                Quietly(Sub() SetRtf(content))
             Else
                 Quietly(Sub() Text = content)
             End If
