@@ -111,14 +111,14 @@ Module Ui
         Return Descendants(parent).OfType(Of T)().FirstOrDefault(pick)
     End Function
 
-    ''' <summary>When the dialog titled title opens, fills its fields in order and presses OK.</summary>
+    ''' <summary>When the dialog titled title opens, fills its fields in order (Nothing skips one) and presses OK.</summary>
     Public Sub Answer(ByVal title As String, ByVal ParamArray values() As String)
         WhenShown(title, Sub(f)
                              Dim fields As List(Of Control) = Descendants(f).Where(Function(c) TypeOf c Is TextBox OrElse TypeOf c Is ComboBox).ToList()
                              For i As Integer = 0 To values.Length - 1
                                  If TypeOf fields(i) Is ComboBox Then
                                      CType(fields(i), ComboBox).SelectedItem = values(i)
-                                 Else
+                                 ElseIf values(i) IsNot Nothing Then
                                      fields(i).Text = values(i)
                                  End If
                              Next

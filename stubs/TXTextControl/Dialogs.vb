@@ -71,8 +71,12 @@ Namespace TXTextControl
             If answer IsNot Nothing Then SelectionAlignment = CType([Enum].Parse(GetType(System.Windows.Forms.HorizontalAlignment), answer(0)), System.Windows.Forms.HorizontalAlignment)
         End Sub
 
+        ''' <summary>Mono's box keeps no tab stops or bullets, so the stand-in keeps the ones last set.</summary>
+        Public Shadows Property SelectionTabs As Integer() = New Integer() {}
+        Public Shadows Property SelectionBullet As Boolean
+
         Public Sub TabDialog()
-            Dim answer() As String = FieldDialog.Ask("Tabs", 0, "Tabs|Tab stops (pixels):" & String.Join(" ", If(SelectionTabs, New Integer() {})))
+            Dim answer() As String = FieldDialog.Ask("Tabs", 0, "Tabs|Tab stops (pixels):" & String.Join(" ", SelectionTabs))
             If answer IsNot Nothing Then SelectionTabs = answer(0).Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries).Select(Function(t) CInt(Val(t))).ToArray()
         End Sub
 
