@@ -148,11 +148,13 @@ Module Ui
     ''' <summary>
     ''' Opens the main window as the program does. Its Load opens the first command-line argument
     ''' as a document: under the test host that is no document, so its message is answered, and
-    ''' File > New then leaves that name for an untitled document.
+    ''' File > New then leaves that name for an untitled document. loaded sees the window
+    ''' right after its Load.
     ''' </summary>
-    Public Function OpenForm1() As Form1
+    Public Function OpenForm1(Optional ByVal loaded As Action(Of Form1) = Nothing) As Form1
         Press("", "OK")
         Dim main As Form1 = Global.AbleWordApp.My.MyProject.Forms.Form1
+        If loaded IsNot Nothing Then AddHandler main.Load, Sub() loaded(main)
         main.Show()
         Pump(200)
         main.MenuItem02.PerformClick()
