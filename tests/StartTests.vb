@@ -9,6 +9,9 @@ Public Class StartTests
                    Assert.Equal(210.0F, main.TextControl.PageSize.Width)
                    Assert.Equal(297.0F, main.TextControl.PageSize.Height)
                    Assert.Equal(before + 1, Global.AbleWordApp.My.Settings.RunCnt)
+                   Ui.Pump(600)
+                   Assert.True(main.TextControl.Focused)
+                   Assert.False(main.TickTimer.Enabled)
                End Sub)
     End Sub
 

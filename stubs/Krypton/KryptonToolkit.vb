@@ -80,11 +80,13 @@ Namespace ComponentFactory.Krypton.Toolkit
         Public Property LabelStyle As LabelStyle
     End Class
 
+    ''' <summary>A label that wraps its text in its width and grows in height to show all of it.</summary>
     Public Class KryptonWrapLabel
         Inherits Label
 
-        Public Sub New()
-            AutoSize = True
+        Protected Overrides Sub OnLayout(ByVal e As LayoutEventArgs)
+            MyBase.OnLayout(e)
+            Height = TextRenderer.MeasureText(Text, Font, New Size(Width, Integer.MaxValue), TextFormatFlags.WordBreak).Height
         End Sub
     End Class
 

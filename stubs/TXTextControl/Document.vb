@@ -296,23 +296,11 @@ Namespace TXTextControl
             _table.SelectBlock(_table.Row, _table.Row, _table.Cell, _table.Cell)
         End Sub
 
-        Public ReadOnly Property GetItem As TableRow
+        Public ReadOnly Property GetItem As TablePart
             Get
-                Return New TableRow(_table)
+                Return New TablePart(Sub() _table.SelectBlock(_table.Row, _table.Row, 0, Integer.MaxValue))
             End Get
         End Property
-    End Class
-
-    Public Class TableRow
-        Private ReadOnly _table As Table
-
-        Friend Sub New(ByVal table As Table)
-            _table = table
-        End Sub
-
-        Public Sub [Select]()
-            _table.SelectBlock(_table.Row, _table.Row, 0, Integer.MaxValue)
-        End Sub
     End Class
 
     Public Class TableColumnCollection
@@ -346,23 +334,11 @@ Namespace TXTextControl
             _table.SelectBlock(_table.Row, _table.Row, _table.Cell, _table.Cell)
         End Sub
 
-        Public ReadOnly Property GetItem As TableColumn
+        Public ReadOnly Property GetItem As TablePart
             Get
-                Return New TableColumn(_table)
+                Return New TablePart(Sub() _table.SelectBlock(0, _table.Grid.Count - 1, _table.Cell, _table.Cell))
             End Get
         End Property
-    End Class
-
-    Public Class TableColumn
-        Private ReadOnly _table As Table
-
-        Friend Sub New(ByVal table As Table)
-            _table = table
-        End Sub
-
-        Public Sub [Select]()
-            _table.SelectBlock(0, _table.Grid.Count - 1, _table.Cell, _table.Cell)
-        End Sub
     End Class
 
     Public Class TableCellCollection
@@ -386,21 +362,27 @@ Namespace TXTextControl
             _table.SelectBlock(_table.Row, _table.Row, _table.Cell, _table.Cell)
         End Sub
 
-        Public ReadOnly Property GetItem As TableCell
+        Public ReadOnly Property GetItem As TablePart
             Get
-                Dim cell As TableCell = _table.Grid(_table.Row)(_table.Cell)
-                cell.Table = _table
-                Return cell
+                Return New TablePart(Sub() _table.SelectBlock(_table.Row, _table.Row, _table.Cell, _table.Cell))
             End Get
         End Property
     End Class
 
     Public Class TableCell
-        Friend Table As Table
         Public Property ColumnSpan As Integer = 1
+    End Class
+
+    ''' <summary>The row, column or cell at the input position; Select makes it the selection.</summary>
+    Public Class TablePart
+        Private ReadOnly _select As Action
+
+        Friend Sub New(ByVal [select] As Action)
+            _select = [select]
+        End Sub
 
         Public Sub [Select]()
-            Table.SelectBlock(Table.Row, Table.Row, Table.Cell, Table.Cell)
+            _select()
         End Sub
     End Class
 
