@@ -10,27 +10,31 @@ Imports System.Threading
 Module Ui
     Public Const ProxyPort As Integer = 18914
     Private _invoker As Control
-    Private _thread As Threading.Thread
     Private ReadOnly _pending As New List(Of System.Windows.Forms.Timer)
     ''' <summary>A fresh folder for the files a test writes.</summary>
     Public ReadOnly Folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "ablewordtests-" & Guid.NewGuid().ToString("N"))).FullName
 
     Private Sub Start()
-        ' File > Exit ends the window thread's loop; the next test starts another.
-        If _thread IsNot Nothing AndAlso Not _thread.Join(200) Then Return
+        If _invoker IsNot Nothing Then Return
         ' The update check reaches only the stand-in server on this machine.
         WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & ProxyPort)
         Environment.CurrentDirectory = Folder
+        ' Mono's file dialogs open in the folder the last one was left in, which may be gone since.
+        File.Delete(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), ".mono", "mwf_config"))
         Dim ready As New ManualResetEvent(False)
-        _thread = New Thread(Sub()
-                                 _invoker = New Control()
-                                 _invoker.CreateControl()
-                                 ready.Set()
-                                 Application.Run()
-                             End Sub)
-        _thread.SetApartmentState(ApartmentState.STA)
-        _thread.IsBackground = True
-        _thread.Start()
+        ' File > Exit ends the message loop; the thread runs another, since Mono's WinForms
+        ' synchronization context stays bound to the first window thread.
+        Dim thread As New Thread(Sub()
+                                     _invoker = New Control()
+                                     _invoker.CreateControl()
+                                     ready.Set()
+                                     Do
+                                         Application.Run()
+                                     Loop
+                                 End Sub)
+        thread.SetApartmentState(ApartmentState.STA)
+        thread.IsBackground = True
+        thread.Start()
         ready.WaitOne()
     End Sub
 
@@ -126,9 +130,14 @@ Module Ui
                          End Sub)
     End Sub
 
-    ''' <summary>When the file dialog titled title opens, types path, picks the filter (1-based; 0 keeps it) and confirms.</summary>
+    ''' <summary>
+    ''' When the file dialog titled title opens, types path, picks the filter (1-based; 0 keeps it)
+    ''' and confirms. It waits first: Mono's dialog makes thumbnails of the images it lists on a
+    ''' thread, and closing it while they are made deadlocks it.
+    ''' </summary>
     Public Sub ChooseFile(ByVal title As String, ByVal path As String, Optional ByVal filterIndex As Integer = 0)
         WhenShown(title, Sub(f)
+                             Pump(500)
                              Dim boxes As List(Of ComboBox) = f.Controls.OfType(Of ComboBox)().Where(Function(c) c.GetType() Is GetType(ComboBox)).ToList()
                              If filterIndex > 0 Then boxes(0).SelectedIndex = filterIndex - 1
                              boxes(1).Text = path

@@ -76,6 +76,9 @@ Public Class UpdateTests
         Ui.Run(Sub()
                    Global.AbleWordApp.My.Settings.RunCnt = 0
                    Dim main As Form1 = Ui.OpenForm1()
+                   main.MenuItem17.PerformClick()
+                   Assert.True(Within(10, Function() Not main.DocumentWorker.IsBusy))
+                   Assert.False(main.TimerOne.Enabled)
                    PressKey(main, Keys.ShiftKey)
                    Assert.Equal(30, Global.AbleWordApp.My.Settings.RunCnt)
                    For Each answer As KeyValuePair(Of String, Boolean) In New Dictionary(Of String, Boolean) From {
