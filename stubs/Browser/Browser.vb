@@ -2,15 +2,11 @@
 ' named by ABLEWORD_BROWSER_LOG (default /tmp/browser.log).
 ' Mono 6.8 runs Process.Start(url) only as a program at <working directory>/<url>, so a test
 ' copies this .exe to that path, and the address is then the end of its own path.
-' Given arguments instead (BROWSER="mono Browser.exe" for xdg-open), it records those.
 Module Program
-    Sub Main(args As String())
-        Dim url = String.Join(" ", args)
-        If args.Length = 0 Then
-            url = Environment.GetCommandLineArgs()(0)
-            Dim here = Environment.CurrentDirectory & "/"
-            If url.StartsWith(here) Then url = url.Substring(here.Length)
-        End If
+    Sub Main()
+        Dim url = Environment.GetCommandLineArgs()(0)
+        Dim here = Environment.CurrentDirectory & "/"
+        If url.StartsWith(here) Then url = url.Substring(here.Length)
         Dim log = If(Environment.GetEnvironmentVariable("ABLEWORD_BROWSER_LOG"), "/tmp/browser.log")
         File.AppendAllText(log, url & vbLf)
     End Sub
