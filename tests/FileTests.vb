@@ -105,6 +105,7 @@ Public Class FileTests
         Dim before As Integer = If(Directory.Exists(pdfs), Directory.GetFiles(pdfs, "*.pdf").Length, 0)
         Ui.Run(Sub()
                    Dim main As Form1 = Ui.OpenForm1()
+                   main.MenuItem06.PerformClick()
                    main.TextControl.Text = "Printed page"
                    main.MenuItem06.PerformClick()
                    Dim shown As PrintPreviewControl = Nothing
@@ -116,10 +117,10 @@ Public Class FileTests
                    Assert.Equal("", shown.Document.DocumentName)
                End Sub)
         Dim deadline As Date = Date.Now.AddSeconds(30)
-        Do Until Directory.Exists(pdfs) AndAlso Directory.GetFiles(pdfs, "*.pdf").Length > before OrElse Date.Now > deadline
+        Do Until Directory.Exists(pdfs) AndAlso Directory.GetFiles(pdfs, "*.pdf").Length > before + 1 OrElse Date.Now > deadline
             Threading.Thread.Sleep(200)
         Loop
-        Assert.True(Directory.GetFiles(pdfs, "*.pdf").Length > before)
+        Assert.True(Directory.GetFiles(pdfs, "*.pdf").Length > before + 1)
     End Sub
 
     <Fact>

@@ -183,7 +183,7 @@ Namespace TXTextControl
                     Dim rest As String = Text.Substring(printed)
                     Dim fitted, lineCount As Integer
                     e.Graphics.MeasureString(rest, Font, e.MarginBounds.Size, StringFormat.GenericDefault, fitted, lineCount)
-                    fitted = Math.Max(1, Math.Min(fitted, rest.Length))
+                    fitted = Math.Min(Math.Max(1, fitted), rest.Length)
                     e.Graphics.DrawString(rest.Substring(0, fitted), Font, Brushes.Black, e.MarginBounds, StringFormat.GenericDefault)
                     printed += fitted
                     e.HasMorePages = printed < Text.Length
