@@ -37,7 +37,6 @@ Partial Class formControl
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "AbleWord"
-        Me.TopMost = True
         Me.ResumeLayout(False)
 
     End Sub
