@@ -36,7 +36,7 @@ Partial Class formControl
         Me.Name = "formControl"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        Me.Text = "AbleWord"
+        Me.Text = "Loading"
         Me.ResumeLayout(False)
 
     End Sub

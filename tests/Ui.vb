@@ -12,7 +12,7 @@ Module Ui
     Private _invoker As Control
     Private ReadOnly _pending As New List(Of System.Windows.Forms.Timer)
     ''' <summary>A fresh folder for the files a test writes.</summary>
-    Public ReadOnly Folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "ablewordtests-" & Guid.NewGuid().ToString("N"))).FullName
+    Public ReadOnly Folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "wordprocessortests-" & Guid.NewGuid().ToString("N"))).FullName
 
     Private Sub Start()
         If _invoker IsNot Nothing Then Return

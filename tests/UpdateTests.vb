@@ -29,7 +29,7 @@ Public Class UpdateTests
         Directory.CreateDirectory(Path.GetDirectoryName(target))
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Browser.exe"), target, True)
         Dim log As String = Path.Combine(Ui.Folder, "browser.log")
-        Environment.SetEnvironmentVariable("ABLEWORD_BROWSER_LOG", log)
+        Environment.SetEnvironmentVariable("BROWSER_LOG", log)
         Return log
     End Function
 

@@ -1,5 +1,5 @@
 ' Stand-in for the ComponentFactory.Krypton.Toolkit window toolkit, which no registry here serves.
-' Plain Windows Forms classes with only the members AbleWord calls; no palettes are drawn.
+' Plain Windows Forms classes with only the members the word processor calls; no palettes are drawn.
 Imports System.ComponentModel
 
 Namespace ComponentFactory.Krypton.Toolkit

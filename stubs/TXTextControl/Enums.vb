@@ -1,4 +1,4 @@
-' Stand-in for the TXTextControl word-processing component: the enumerations AbleWord names.
+' Stand-in for the TXTextControl word-processing component: the enumerations the word processor names.
 Namespace TXTextControl
 
     Public Enum StreamType

@@ -1,4 +1,4 @@
-' Stand-in for AbleWord's update server (www.app-updates.example). It is reached as an HTTP proxy
+' Stand-in for the word processor's update server (www.app-updates.example). It is reached as an HTTP proxy
 ' on 127.0.0.1 (http_proxy=http://127.0.0.1:PORT) and answers GET .../update14.txt with one line:
 ' the version number it was started with. Usage: UpdateServer.exe <version> <port>
 
