@@ -21,13 +21,13 @@ Public Class UpdateTests
     End Function
 
     ''' <summary>
-    ''' Mono reaches a browser only as a program at working directory/address, so the browser
-    ''' stand-in is put there for the address; it writes the address into the returned log.
+    ''' Mono reaches a browser only as a program at PATH folder/address, so the folder where the
+    ''' browser stand-in's build puts its launchers goes on PATH; it writes each address into the
+    ''' returned log.
     ''' </summary>
-    Private Shared Function Browser(ByVal url As String) As String
-        Dim target As String = Path.Combine(Environment.CurrentDirectory, url)
-        Directory.CreateDirectory(Path.GetDirectoryName(target))
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Browser.exe"), target, True)
+    Private Shared Function Browser() As String
+        Dim links As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory.Replace("/tests/bin/", "/stubs/Browser/bin/"), "links")
+        Environment.SetEnvironmentVariable("PATH", links & ":" & Environment.GetEnvironmentVariable("PATH"))
         Dim log As String = Path.Combine(Ui.Folder, "browser.log")
         Environment.SetEnvironmentVariable("BROWSER_LOG", log)
         Return log
@@ -51,10 +51,9 @@ Public Class UpdateTests
                        main = Ui.OpenForm1()
                        Assert.True(Within(12, Function() main.Button11.Available))
                        Assert.Equal(1, server.Requests)
-                       Dim log As String = Browser("http://www.app-updates.example/downloaduser.php?id=YOUR_DOWNLOAD_ID")
+                       Dim log As String = Browser()
                        main.Button11.PerformClick()
                        Assert.True(Within(10, Function() File.Exists(log)))
-                       Browser("http://www.author.example/?r=software-releases&download=AbleWord")
                        Ui.WhenShown("About AbleWord", Sub(f)
                                                           Dim download As LinkLabel = Ui.Find(Of LinkLabel)(f, Function(l) l.Name = "ulabel")
                                                           Assert.True(download.Visible)
