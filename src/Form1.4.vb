@@ -18,9 +18,9 @@ Partial Public Class Form1
                     If HasPrimaryHeaderOrFooter() = False Then
                         section.HeadersAndFooters.Add(e)
                     End If
-                    ' When this comparison holds and a first-page header already exists, the field
-                    ' goes into the first-page header instead of the normal one.
-                    If section.HeaderFooterType = GetTextControl().InputPosition.Page Then
+                    ' When the caret is on the first page and a first-page header already exists,
+                    ' the field goes into the first-page header instead of the normal one.
+                    If GetTextControl().InputPosition.Page = 1 Then
                         If section.HeadersAndFooters.GetItem(HeaderFooterType.FirstHeader) Is Nothing Then
                         Else
                             e = HeaderFooterType.FirstHeader
@@ -31,7 +31,7 @@ Partial Public Class Form1
                     If HasSecondaryHeaderOrFooter() = False Then
                         section.HeadersAndFooters.Add(e)
                     End If
-                    If section.HeaderFooterType = GetTextControl().InputPosition.Page Then
+                    If GetTextControl().InputPosition.Page = 1 Then
                         If section.HeadersAndFooters.GetItem(HeaderFooterType.FirstFooter) Is Nothing Then
                         Else
                             e = HeaderFooterType.FirstFooter
@@ -145,9 +145,9 @@ Partial Public Class Form1
             Dim r As Object = MessageBox.Show("Would you like to save " + AppState.DocName, "Save Document", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Warning)
             If r = DialogResult.Yes Then
                 SaveQuick()
-                ' Choosing Yes saves and then still cancels the close, so the window stays open
-                ' after saving. Cancel also keeps it open, and No lets it close unsaved.
-                e.Cancel = True
+                ' Choosing Yes saves and closes; a save that failed or was cancelled keeps the
+                ' window open. Cancel also keeps it open, and No lets it close unsaved.
+                e.Cancel = AppState.DocIsModified
             End If
             If r = DialogResult.Cancel Then
                 e.Cancel = True
@@ -181,6 +181,7 @@ Partial Public Class Form1
         s.Init(GetTextControl())
         ' Modal: the editor is blocked until the statistics window closes.
         s.ShowDialog()
+        s.Dispose()
     End Sub
 
     Private Sub OnToggleControlCharsClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button28.Click

@@ -313,19 +313,20 @@ Partial Public Class Form1
             ' The file is written in the format recorded when it was opened or last saved as, not
             ' one taken from the extension.
             GetTextControl.Save(ActiveFile, ActiveType, SaveSettings)
+            DocIsModified = False
         Catch ex As Exception
             MessageBox.Show(ex.Message, ResourceStrings.GetString(111249418), MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
-        DocIsModified = False
 
     End Sub
 
     ''' <summary>
     ''' ResetDocument runs first so unsaved changes are offered for saving before the dialog
-    ''' appears.
+    ''' appears. Changes still unsaved after it (Cancel, or a failed save) stop the open.
     ''' </summary>
     Public Sub OpenDoc()
         ResetDocument()
+        If DocIsModified Then Exit Sub
         If OpenFileDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
             FileToOpen = OpenFileDialog.FileName
             ' formControl stays visible only while loading. OpenDocSub catches every exception, so
@@ -413,8 +414,10 @@ Partial Public Class Form1
                 End If
             End If
         Catch ex As Exception
-            ' Load errors are shown and swallowed, so callers always carry on.
+            ' A load error is shown, then the untitled defaults come back, so a quick save cannot
+            ' write over the file that failed to load.
             MessageBox.Show((ex.Message))
+            ResetDocument()
 
         End Try
 
@@ -471,7 +474,6 @@ Partial Public Class Form1
 
             DocName = Path.GetFileNameWithoutExtension(SaveFileDialog.FileName)
             Me.Text = ResourceStrings.GetString(111250158) & ActiveFile
-            DocIsModified = False
 
 
             ' These indexes must use the same numbering as the preselection above.
@@ -506,9 +508,10 @@ Partial Public Class Form1
             Try
 
                 GetTextControl.Save(ActiveFile, ActiveType, SaveSettings)
+                DocIsModified = False
             Catch ex As Exception
                 ' A failed save is reported but not rethrown. The new file name and title stay as
-                ' set above.
+                ' set above, and the document stays modified.
                 MessageBox.Show(ex.Message, ResourceStrings.GetString(111249418), MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
@@ -518,6 +521,7 @@ Partial Public Class Form1
         Dim stats As New frmStatistics()
         stats.Init(GetTextControl)
         stats.ShowDialog()
+        stats.Dispose()
     End Sub
 
     ''' <summary>

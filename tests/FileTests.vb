@@ -30,9 +30,13 @@ Public Class FileTests
     End Sub
 
     <Fact>
-    Public Sub OpenLoadsAFileWithNoExtensionAndRefusesAnUnknownOne()
+    Public Sub OpenLoadsAFileWithNoExtensionAndRefusesAnUnknownOrCorruptOne()
         Ui.Run(Sub()
                    Dim main As Form1 = Ui.OpenForm1()
+                   main.TextControl.SelectedText = "draft"
+                   Ui.Press("", "Cancel")
+                   main.MenuItem03.PerformClick()
+                   Assert.Equal("draft", main.TextControl.Text)
                    Dim plain As String = Saved("letter")
                    main.TextControl.Text = "Dear reader"
                    main.TextControl.Save(plain, StreamType.RichTextFormat, Nothing)
@@ -48,13 +52,16 @@ Public Class FileTests
                    Assert.False(Global.AbleWordApp.My.MyProject.Forms.formControl.Visible)
 
                    File.WriteAllText(Saved("notes.txt"), "notes")
-                   Ui.ChooseFile("Open AbleWord Document", Saved("notes.txt"))
-                   Ui.Press("", "OK")
-                   main.Button02.PerformClick()
-                   Assert.Equal("", AppState.ActiveFile)
-                   Assert.Equal("", AppState.DocName)
-                   Assert.Equal("", main.Text)
-                   Assert.Equal(StreamType.RichTextFormat, AppState.ActiveType)
+                   File.WriteAllText(Saved("corrupt"), "{\rtf1 \'zz x}")
+                   For Each refused As String In {"notes.txt", "corrupt"}
+                       Ui.ChooseFile("Open AbleWord Document", Saved(refused))
+                       Ui.Press("", "OK")
+                       main.Button02.PerformClick()
+                       Assert.Equal("", AppState.ActiveFile)
+                       Assert.Equal("", AppState.DocName)
+                       Assert.Equal("", main.Text)
+                       Assert.Equal(StreamType.RichTextFormat, AppState.ActiveType)
+                   Next
                End Sub)
     End Sub
 
@@ -74,6 +81,12 @@ Public Class FileTests
                    main.Button03.PerformClick()
                    Assert.Contains("first second", File.ReadAllText(Saved("report.rtf")))
                    Assert.False(AppState.DocIsModified)
+                   File.Delete(Saved("report.rtf"))
+                   Directory.CreateDirectory(Saved("report.rtf"))
+                   main.TextControl.SelectedText = " third"
+                   Ui.Press("", "OK")
+                   main.Button03.PerformClick()
+                   Assert.True(AppState.DocIsModified)
                End Sub)
     End Sub
 
@@ -84,14 +97,16 @@ Public Class FileTests
         Ui.Run(Sub()
                    Dim main As Form1 = Ui.OpenForm1()
                    main.SaveFileDialog.Filter = "1|*.1|2|*.2|3|*.3|4|*.4|5|*.5|6|*.6|7|*.7"
-                   main.TextControl.Text = "a < b"
                    For index As Integer = 1 To 7
+                       main.TextControl.SelectAll()
+                       main.TextControl.SelectedText = "a < b"
                        Dim file As String = Saved("format." & index)
                        Ui.ChooseFile("Save As", file, index)
                        If index = 2 OrElse index = 4 Then Ui.Press("", "OK")
                        main.MenuItem05.PerformClick()
                        Assert.Equal(expected(index - 1), AppState.ActiveType)
                        Assert.Equal(index <> 2 AndAlso index <> 4, IO.File.Exists(file))
+                       Assert.Equal(index = 2 OrElse index = 4, AppState.DocIsModified)
                    Next
                    Assert.StartsWith("{\rtf", File.ReadAllText(Saved("format.3")))
                    Assert.Equal("a < b", File.ReadAllText(Saved("format.5")))
@@ -134,8 +149,10 @@ Public Class FileTests
                    Ui.Press("Save Document", "Yes")
                    Ui.ChooseFile("Save As", Saved("closing.txt"))
                    main.Close()
-                   Assert.True(main.Visible)
+                   Assert.True(main.IsDisposed)
                    Assert.True(File.Exists(Saved("closing.txt")))
+                   Global.AbleWordApp.My.MyProject.Forms.Form1 = Nothing
+                   main = Ui.OpenForm1()
                    main.TextControl.SelectedText = "more"
                    Ui.Press("Save Document", "No")
                    main.MenuItem08.PerformClick()

@@ -24,13 +24,6 @@ Namespace TXTextControl
         Public ReadOnly Property PageMargins As PageMargins
         Public Property Columns As Integer = 1
         Public Property BorderWidth As Integer
-
-        ''' <summary>The page on which the first-page header and footer stand: the section's first.</summary>
-        Public ReadOnly Property HeaderFooterType As Integer
-            Get
-                Return 1
-            End Get
-        End Property
     End Class
 
     ''' <summary>The page margins, kept in twips and given in the control's PageUnit.</summary>
