@@ -511,7 +511,7 @@ Partial Public Class Form1
                 DocIsModified = False
             Catch ex As Exception
                 ' A failed save is reported but not rethrown. The new file name and title stay as
-                ' set above, and the document stays modified.
+                ' set above, and the modified mark stays as it was.
                 MessageBox.Show(ex.Message, ResourceStrings.GetString(111249418), MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
