@@ -33,10 +33,8 @@ Partial Public Class Form1
 
     Private Sub InitializeEditor(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Counts program starts: a stored count of 4 becomes 5 on this start.
-        Dim ivar As Integer = My.Settings.RunCnt
-        ivar = ivar + 1
-        My.Settings.RunCnt = ivar
-        UserAppData = FileIO.SpecialDirectories.CurrentUserApplicationData.ToString
+        My.Settings.RunCnt = My.Settings.RunCnt + 1
+        UserAppData = FileIO.SpecialDirectories.CurrentUserApplicationData
         ' The unit is set first so that 210 and 297 are read as millimetres, which gives an A4
         ' portrait page.
         GetTextControl.PageUnit = MeasuringUnit.Millimeter
@@ -67,8 +65,7 @@ Partial Public Class Form1
             ' Element 0 is the executable path, so a file passed on the command line sits at index
             ' 1. With no argument the index is out of range and the catch falls back to an empty
             ' name.
-            Dim arr() As Object = System.Environment.GetCommandLineArgs
-            FileToOpen = CStr(arr(1))
+            FileToOpen = System.Environment.GetCommandLineArgs()(1)
         Catch ex As Exception
             FileToOpen = String.Empty
 
@@ -187,7 +184,6 @@ Partial Public Class Form1
 
 
     Private Sub OnInsertImageClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClickMenuItem04.Click
-        Dim newImage As New TXTextControl.Image
         GetTextControl.Images.Add()
 
     End Sub
@@ -416,7 +412,7 @@ Partial Public Class Form1
         Catch ex As Exception
             ' A load error is shown, then the untitled defaults come back, so a quick save cannot
             ' write over the file that failed to load.
-            MessageBox.Show((ex.Message))
+            MessageBox.Show(ex.Message)
             ResetDocument()
 
         End Try
@@ -466,11 +462,9 @@ Partial Public Class Form1
             ' ActiveExt comes from the typed file name, but ActiveType comes from the chosen
             ' filter. A name whose extension differs from the filter is still saved in the
             ' filter's format.
-            Dim ename As String = UCase(Path.GetExtension(SaveFileDialog.FileName))
-
             ActiveFile = SaveFileDialog.FileName
 
-            ActiveExt = ename
+            ActiveExt = UCase(Path.GetExtension(SaveFileDialog.FileName))
 
             DocName = Path.GetFileNameWithoutExtension(SaveFileDialog.FileName)
             Me.Text = ResourceStrings.GetString(111250158) & ActiveFile

@@ -490,7 +490,7 @@ Partial Public Class Form1
             ' Size is in twips: 2268 = 4 × 567, a frame about 4 cm square.
             Dim size As New Size(2268, 2268)
             textframe = New TextFrame(size)
-            GetTextControl().TextFrames.Add(textframe, TXTextControl.HorizontalAlignment.Left, -1, CType(4, TextFrameInsertionMode))
+            GetTextControl().TextFrames.Add(textframe, TXTextControl.HorizontalAlignment.Left, -1, TextFrameInsertionMode.DisplaceText)
         Catch ex As Exception
             MessageBox.Show(ex.Message, ProductName)
         End Try
@@ -523,21 +523,17 @@ Partial Public Class Form1
         ' No request is made until the run count reaches 30. Pressing Shift in this form sets it
         ' to exactly 30 so the check can run.
         If My.Settings.RunCnt < 30 Then Exit Sub
-        Dim j As String
         Dim wc As New WebClient()
         Dim dataServer As String = "http://www.app-updates.example/update14.txt"
-        Dim localVer As Integer
         Try
             wc.Headers.Add("user-agent", "Mozilla/4.0 (compatible; MSIE 7.0; Windows NT 5.1)")
             Dim dataStream As Stream = wc.OpenRead(dataServer)
             Dim reader As New StreamReader(dataStream)
-            j = reader.ReadLine
             ' Val reads only the leading number of the first line: "15 build" gives 15, and
             ' non-numeric text gives 0, which never exceeds the local version. CInt then rounds,
             ' so "14.6" gives 15.
-            Dim serverVer As Integer = CInt(Val(j))
-            localVer = My.Settings.InternalVersion
-            If serverVer > localVer Then
+            Dim serverVer As Integer = CInt(Val(reader.ReadLine))
+            If serverVer > My.Settings.InternalVersion Then
                 My.Settings.UpdateAvailable = True
             End If
             dataStream.Close()
