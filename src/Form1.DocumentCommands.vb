@@ -529,7 +529,7 @@ Partial Public Class Form1
         GetTextControl.Tables.Add()
     End Sub
 
-    Private Sub OnBlankViewClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub OnWindowActivated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Activated
 
     End Sub
 
@@ -549,7 +549,7 @@ Partial Public Class Form1
         GetTextControl.SectionFormatDialog(0)
     End Sub
 
-    Private Sub OnCloseClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button01.Click
+    Private Sub OnNewToolClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button01.Click
         ResetDocument()
     End Sub
 

@@ -15,7 +15,7 @@ Partial Public Class Form1
                 Case HeaderFooterType.Header
                     ' A header is added only when neither a normal nor a first-page header exists,
                     ' so an existing first-page header is never duplicated by a second header.
-                    If HasPrimaryHeaderOrFooter() = False Then
+                    If HasHeader() = False Then
                         section.HeadersAndFooters.Add(e)
                     End If
                     ' When the caret is on the first page and a first-page header already exists,
@@ -28,7 +28,7 @@ Partial Public Class Form1
                     End If
                     headerFooter = section.HeadersAndFooters.GetItem(e)
                 Case HeaderFooterType.Footer
-                    If HasSecondaryHeaderOrFooter() = False Then
+                    If HasFooter() = False Then
                         section.HeadersAndFooters.Add(e)
                     End If
                     If GetTextControl().InputPosition.Page = 1 Then
@@ -92,7 +92,7 @@ Partial Public Class Form1
     ''' True when the section has a normal or a first-page header. Any exception counts as none,
     ''' which lets AddPageNumberField try to add a header.
     ''' </summary>
-    Private Function HasPrimaryHeaderOrFooter() As Boolean
+    Private Function HasHeader() As Boolean
         If (GetTextControl() Is Nothing) Then
             Return False
         End If
@@ -110,9 +110,9 @@ Partial Public Class Form1
         Return False
     End Function
     ''' <summary>
-    ''' Footer counterpart of HasPrimaryHeaderOrFooter, checking the normal and first-page footers.
+    ''' Footer counterpart of HasHeader, checking the normal and first-page footers.
     ''' </summary>
-    Private Function HasSecondaryHeaderOrFooter() As Boolean
+    Private Function HasFooter() As Boolean
         If (GetTextControl() Is Nothing) Then
             Return False
         End If
@@ -156,7 +156,7 @@ Partial Public Class Form1
         ' Runs on every close attempt, including ones just cancelled above.
         My.Settings.Save()
     End Sub
-    Private Sub OnInsertTableClick2(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button29.Click
+    Private Sub OnInsertTableToolClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button29.Click
         GetTextControl().Tables.Add()
     End Sub
     Private Sub OnNoOpClick1(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -168,12 +168,12 @@ Partial Public Class Form1
     Private Sub OnNoOpClick3(ByVal sender As Object, ByVal e As System.EventArgs)
 
     End Sub
-    Private Sub OnSectionFormatClick2(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button26.Click
+    Private Sub OnSectionFormatToolClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button26.Click
         ' The number passed selects the section format dialog's starting page. Each menu entry
         ' below passes a different one.
         GetTextControl().SectionFormatDialog(0)
     End Sub
-    Private Sub OnFindClick2(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button41.Click
+    Private Sub OnFindToolClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button41.Click
         GetTextControl().Find()
     End Sub
     Private Sub OnStatisticsClick2(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -481,7 +481,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub OnInsertTextFrameClick2(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button10.Click
+    Private Sub OnInsertTextFrameToolClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button10.Click
         Try
 
             ' add new textframe
@@ -497,7 +497,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub OnAboutClick2(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button07.Click
+    Private Sub OnAboutToolClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button07.Click
         FormAbout.Show()
     End Sub
 
@@ -553,7 +553,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub OnWebsiteClick2(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button11.Click
+    Private Sub OnDownloadUpdateClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button11.Click
         Process.Start("http://www.app-updates.example/downloaduser.php?id=YOUR_DOWNLOAD_ID")
     End Sub
     Private Sub OnNoOpClick6(ByVal sender As Object, ByVal e As System.EventArgs)

@@ -20,7 +20,7 @@ Public Class FormAbout
     ''' <summary>
     ''' ulabel starts hidden in the designer, so this runs only after other code makes it visible.
     ''' </summary>
-    Private Sub donor_linkclicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles ulabel.LinkClicked
+    Private Sub ulabel_LinkClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles ulabel.LinkClicked
         Process.Start("http://www.author.example/?r=software-releases&download=AbleWord")
     End Sub
 
