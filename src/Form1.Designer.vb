@@ -139,10 +139,10 @@ Partial Public Class Form1
     Friend WithEvents KryptonManager As ComponentFactory.Krypton.Toolkit.KryptonManager
     Friend WithEvents OpenFileDialog As System.Windows.Forms.OpenFileDialog
     Friend WithEvents SaveFileDialog As System.Windows.Forms.SaveFileDialog
-    Friend WithEvents TickTimer As System.Windows.Forms.Timer
-    Friend WithEvents TimerOne As System.Windows.Forms.Timer
-    Friend WithEvents DocumentWorker As System.ComponentModel.BackgroundWorker
-    Friend WithEvents TimerTwo As System.Windows.Forms.Timer
+    Friend WithEvents FocusTimer As System.Windows.Forms.Timer
+    Friend WithEvents UpdateCheckTimer As System.Windows.Forms.Timer
+    Friend WithEvents UpdateWorker As System.ComponentModel.BackgroundWorker
+    Friend WithEvents UpdateNoticeTimer As System.Windows.Forms.Timer
 
 #Region " Windows Form Designer generated code "
     <System.Diagnostics.DebuggerStepThrough()> _
@@ -285,10 +285,10 @@ Partial Public Class Form1
         Me.KryptonManager = New ComponentFactory.Krypton.Toolkit.KryptonManager(Me._components)
         Me.OpenFileDialog = New System.Windows.Forms.OpenFileDialog
         Me.SaveFileDialog = New System.Windows.Forms.SaveFileDialog
-        Me.TickTimer = New System.Windows.Forms.Timer(Me._components)
-        Me.TimerOne = New System.Windows.Forms.Timer(Me._components)
-        Me.DocumentWorker = New System.ComponentModel.BackgroundWorker
-        Me.TimerTwo = New System.Windows.Forms.Timer(Me._components)
+        Me.FocusTimer = New System.Windows.Forms.Timer(Me._components)
+        Me.UpdateCheckTimer = New System.Windows.Forms.Timer(Me._components)
+        Me.UpdateWorker = New System.ComponentModel.BackgroundWorker
+        Me.UpdateNoticeTimer = New System.Windows.Forms.Timer(Me._components)
         Me.MenuStrip.SuspendLayout()
         Me.ToolStripContainer.ContentPanel.SuspendLayout()
         Me.ToolStripContainer.TopToolStripPanel.SuspendLayout()
@@ -1318,20 +1318,20 @@ Partial Public Class Form1
         Me.OpenFileDialog.SupportMultiDottedExtensions = True
         Me.OpenFileDialog.Title = "Open AbleWord Document"
         '
-        'TickTimer
+        'FocusTimer
         '
-        Me.TickTimer.Enabled = True
-        Me.TickTimer.Interval = 500
+        Me.FocusTimer.Enabled = True
+        Me.FocusTimer.Interval = 500
         '
-        'TimerOne
+        'UpdateCheckTimer
         '
-        Me.TimerOne.Enabled = True
-        Me.TimerOne.Interval = 3000
+        Me.UpdateCheckTimer.Enabled = True
+        Me.UpdateCheckTimer.Interval = 3000
         '
-        'TimerTwo
+        'UpdateNoticeTimer
         '
-        Me.TimerTwo.Enabled = True
-        Me.TimerTwo.Interval = 12000
+        Me.UpdateNoticeTimer.Enabled = True
+        Me.UpdateNoticeTimer.Interval = 12000
         '
         'Form1
         '

@@ -534,11 +534,11 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub OnFocusEditorClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TickTimer.Tick
+    Private Sub OnFocusEditorTick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FocusTimer.Tick
 
         GetTextControl.Focus()
-        ' After this handler runs, TickTimer stays off until something else enables it.
-        TickTimer.Enabled = False
+        ' After this handler runs, FocusTimer stays off until something else enables it.
+        FocusTimer.Enabled = False
     End Sub
 
     Private Sub OnPrintPreviewToolClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button08.Click

@@ -503,20 +503,20 @@ Partial Public Class Form1
 
 
     Private Sub OnOptionsClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClickMenuItem08.Click
-        SpellChecker().OptionsDialog()
+        SpellChecker.OptionsDialog()
     End Sub
-    Private Sub OnCheckUpdatesClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem17.Click, Button09.Click, TimerOne.Tick
+    Private Sub OnCheckUpdatesClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem17.Click, Button09.Click, UpdateCheckTimer.Tick
         ' The timer is stopped before starting the check so it does not fire while the worker
         ' runs.
-        TimerOne().Enabled = False
-        DocumentWorker().RunWorkerAsync()
+        UpdateCheckTimer.Enabled = False
+        UpdateWorker.RunWorkerAsync()
     End Sub
 
     ''' <summary>
     ''' Runs on a worker thread from DoWorkEventArgs. It only raises the UpdateAvailable flag and
     ''' never clears it, so once set, later runs leave at once until something else resets it.
     ''' </summary>
-    Private Sub CheckForUpdate(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles DocumentWorker.DoWork
+    Private Sub CheckForUpdate(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles UpdateWorker.DoWork
         If My.Settings.UpdateAvailable Then
             Exit Sub
         End If
@@ -542,10 +542,10 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub OnUpdateCheckCompleted(ByVal sender As Object, ByVal e As System.EventArgs) Handles DocumentWorker.RunWorkerCompleted, TimerTwo.Tick
+    Private Sub OnUpdateCheckCompleted(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpdateWorker.RunWorkerCompleted, UpdateNoticeTimer.Tick
         ' Notice controls are only ever shown here. When the flag is false they keep whatever
         ' visibility they already had.
-        TimerTwo().Enabled = False
+        UpdateNoticeTimer.Enabled = False
         If My.Settings.UpdateAvailable Then
 
             GetButton11().Visible = True

@@ -11,7 +11,7 @@ Public Class StartTests
                    Assert.Equal(before + 1, Global.AbleWordApp.My.Settings.RunCnt)
                    Ui.Pump(600)
                    Assert.True(main.TextControl.Focused)
-                   Assert.False(main.TickTimer.Enabled)
+                   Assert.False(main.FocusTimer.Enabled)
                End Sub)
     End Sub
 

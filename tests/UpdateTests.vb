@@ -76,8 +76,8 @@ Public Class UpdateTests
                    Global.AbleWordApp.My.Settings.RunCnt = 0
                    Dim main As Form1 = Ui.OpenForm1()
                    main.MenuItem17.PerformClick()
-                   Assert.True(Within(10, Function() Not main.DocumentWorker.IsBusy))
-                   Assert.False(main.TimerOne.Enabled)
+                   Assert.True(Within(10, Function() Not main.UpdateWorker.IsBusy))
+                   Assert.False(main.UpdateCheckTimer.Enabled)
                    PressKey(main, Keys.ShiftKey)
                    Assert.Equal(30, Global.AbleWordApp.My.Settings.RunCnt)
                    For Each answer As KeyValuePair(Of String, Boolean) In New Dictionary(Of String, Boolean) From {
@@ -87,7 +87,7 @@ Public Class UpdateTests
                        PressKey(main, Keys.ControlKey)
                        Assert.False(Global.AbleWordApp.My.Settings.UpdateAvailable)
                        main.MenuItem17.PerformClick()
-                       Assert.True(Within(10, Function() server.Requests = 1 AndAlso Not main.DocumentWorker.IsBusy))
+                       Assert.True(Within(10, Function() server.Requests = 1 AndAlso Not main.UpdateWorker.IsBusy))
                        server.Stop()
                        Assert.Equal(answer.Value, Global.AbleWordApp.My.Settings.UpdateAvailable)
                    Next
