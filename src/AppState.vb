@@ -5,7 +5,7 @@ Module AppState
 
     Public UserAppData As String
     Public UserDictionaryName As String
-    Public pyy As TXSpell.UserDictionary
+    Public PersonalDictionary As TXSpell.UserDictionary
     Public ActiveFile As String
     Public DocName As String
     Public ActiveExt As String

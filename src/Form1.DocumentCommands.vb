@@ -87,22 +87,22 @@ Partial Public Class Form1
         SpellChecker.Create()
         If (File.Exists(UserDictionaryName)) Then
 
-            pyy = New UserDictionary(UserDictionaryName)
-            SpellChecker.Dictionaries.Add(pyy)
-            pyy.Name = ResourceStrings.GetString(111249897)
-            pyy.IsSpellCheckingEnabled = True
+            PersonalDictionary = New UserDictionary(UserDictionaryName)
+            SpellChecker.Dictionaries.Add(PersonalDictionary)
+            PersonalDictionary.Name = ResourceStrings.GetString(111249897)
+            PersonalDictionary.IsSpellCheckingEnabled = True
 
         Else
 
-            pyy = New UserDictionary()
-            pyy.Save(UserDictionaryName)
-            SpellChecker.Dictionaries.Add(pyy)
-            pyy.Name = ResourceStrings.GetString(111249897)
-            pyy.IsSpellCheckingEnabled = True
+            PersonalDictionary = New UserDictionary()
+            PersonalDictionary.Save(UserDictionaryName)
+            SpellChecker.Dictionaries.Add(PersonalDictionary)
+            PersonalDictionary.Name = ResourceStrings.GetString(111249897)
+            PersonalDictionary.IsSpellCheckingEnabled = True
             ' The new dictionary gets one seed word and is saved again so the file on disk holds
             ' that word.
-            pyy.AddWord(ResourceStrings.GetString(111249954))
-            pyy.Save(UserDictionaryName)
+            PersonalDictionary.AddWord(ResourceStrings.GetString(111249954))
+            PersonalDictionary.Save(UserDictionaryName)
 
         End If
     End Sub

@@ -30,7 +30,7 @@ Public Class ToolsTests
                                                         Ui.Find(Of Button)(f, Function(b) b.Text = "OK").PerformClick()
                                                     End Sub)
                    main.ClickMenuItem08.PerformClick()
-                   Assert.False(AppState.pyy.IsSpellCheckingEnabled)
+                   Assert.False(AppState.PersonalDictionary.IsSpellCheckingEnabled)
                    Dim offered As String = Nothing
                    Ui.WhenShown("Spelling", Sub(f)
                                                 offered = Ui.Find(Of TextBox)(f, Function(t) t.Name = "Word").Text
